@@ -132,6 +132,7 @@ Public Class Settings
             ' start positions from 1 to 100.
             SetScreenControls()
         End If
+        r.Close()
         com.Dispose()
         con.Dispose()
     End Sub
@@ -522,6 +523,7 @@ Public Class Settings
                     BolPredefined = False
             End Select
         End If
+        r.Close()
         com.Dispose()
         con.Dispose()
         Return BolPredefined
@@ -545,6 +547,7 @@ Public Class Settings
             ExportFormatId = r.GetInt32(0)
         End If
 
+        r.Close()
         com.Dispose()
         con.Dispose()
         Return ExportFormatId
@@ -650,6 +653,7 @@ Public Class Settings
             ' SQLite returns this as a 64-bit integer, hence the conversion to Int32.
             newid = Convert.ToInt32(objdr.GetValue(0))
         End If
+        objdr.Close()
         objcommand.Dispose()
         cmd.Dispose()
         con.Dispose()

@@ -24,6 +24,7 @@ Module variables
     Public BolIsJalmerex As Boolean = False
     Public BolIsJalmerexClientMatterUser As Boolean = False
     Public BolUpdateScreen As Boolean = False
+    Public BolIsDexco As Boolean = False
 
     Public MyAbout As About
     Public MySettings As Settings
@@ -129,6 +130,7 @@ Module variables
             exportlocalsuffix = myreader.GetString(32)
             exportlocalcourierdetails = myreader.GetInt32(33)
         End If
+        myreader.Close()
         ' The command is disposed before the connection it uses.
         command.Dispose()
         connection.Dispose()
@@ -150,6 +152,49 @@ Module variables
         If myreader.Read Then
             intcourierfeatureenabled = myreader.GetInt32(0)
         End If
+        myreader.Close()
+        command.Dispose()
+        connection.Dispose()
+    End Sub
+    ''' <summary>
+    ''' Reads the single exportsettings row into the export path, file name, time stamp flag,
+    ''' selected format id and Dexco fields.
+    ''' </summary>
+    Public Sub GetExportSettings()
+        Dim sql As String = "select exportpath,exportfilename,filenametimestamp,selectedexportid,dexcolawyer,dexcofullusername,dexcouserid from exportsettings"
+        Dim connection As SQLiteConnection
+        Dim command As SQLiteCommand
+        Dim myreader As SQLiteDataReader
+        connection = New SQLiteConnection(MasterConnectionString)
+        command = New SQLiteCommand(sql)
+        command.Connection = connection
+        connection.Open()
+        myreader = command.ExecuteReader()
+        If myreader.Read Then
+            exportpath = myreader.GetString(0)
+            exportfilename = myreader.GetString(1)
+            filenametimestamp = myreader.GetInt32(2)
+            selectedexportid = myreader.GetInt32(3)
+            exportdexcolawyer = myreader.GetString(4)
+            exportdexcofullusername = myreader.GetString(5)
+            exportdexcouserid = myreader.GetString(6)
+        End If
+        myreader.Close()
+        command.Dispose()
+        connection.Dispose()
+    End Sub
+    ''' <summary>
+    ''' On a first start the database does not exist yet: opening the connection creates the file,
+    ''' and the shipped schema makes its tables and their first rows.
+    ''' </summary>
+    Public Sub CreateDatabase()
+        Dim connection As SQLiteConnection
+        Dim command As SQLiteCommand
+        connection = New SQLiteConnection(MasterConnectionString)
+        command = New SQLiteCommand(My.Resources.synergytrack)
+        command.Connection = connection
+        connection.Open()
+        command.ExecuteNonQuery()
         command.Dispose()
         connection.Dispose()
     End Sub
@@ -163,7 +208,7 @@ Module variables
     Public MasterConnectionString As String = "Data Source=" & App_Path() & "synergytrack.s3db;"
 
     Function App_Path() As String
-        ' The trailing backslash lets callers append a bare file name.
-        Return Application.StartupPath & "\"
+        ' The trailing separator ("\" on Windows) lets callers append a bare file name.
+        Return Application.StartupPath & System.IO.Path.DirectorySeparatorChar
     End Function
 End Module

@@ -74,6 +74,7 @@ Public Class addeditscandata
         If dr.Read() Then
             StrUserID = dr.GetString(0)
         End If
+        dr.Close()
         Cmd.Dispose()
         Con.Dispose()
 
@@ -130,6 +131,7 @@ Public Class addeditscandata
                         ' "PAB%2012Q".
                         StrTheURL = StrTheURL & Trim(dr.GetString(0)) & StrTrackingNo.Replace(" ", "%20").Replace("'", "''") & Trim(dr.GetString(1))
                     End If
+                    dr.Close()
                     Cmd.Dispose()
                     Con.Dispose()
                 Catch ex As Exception
@@ -150,6 +152,7 @@ Public Class addeditscandata
                     If dr.Read() Then
                         StrTrackinguseremailaddress = "" & Trim(dr.GetString(0))
                     End If
+                    dr.Close()
                     Cmd.Dispose()
                     Con.Dispose()
                 Catch ex As Exception

@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class users
+    Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
     <System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
         MyBase.New()

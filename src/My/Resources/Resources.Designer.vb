@@ -41,5 +41,14 @@ Namespace My.Resources
                 resourceCulture = value
             End Set
         End Property
+        
+        '''<summary>
+        '''  Looks up a localized string: the schema that a first start runs to create synergytrack.s3db.
+        '''</summary>
+        Friend ReadOnly Property synergytrack() As String
+            Get
+                Return ResourceManager.GetString("synergytrack", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace

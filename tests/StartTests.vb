@@ -1,0 +1,20 @@
+Imports System.IO
+
+Public Class StartTests
+    Inherits ProgramTest
+
+    <Fact>
+    Public Sub FirstStartCreatesTheDatabaseAndEveryStartLoadsTheStoredSettings()
+        StartProgram().Close()
+        Assert.True(File.Exists(DatabaseFile))
+        Assert.Equal("Default", exportdescription)
+
+        Scalar("update exportsettings set exportfilename=@p0,selectedexportid=@p1", "SCANS.TXT", 0)
+        Scalar("update exportformats set datetimeformat=@p0 where id=0", "yyyyMMdd")
+        Scalar("update couriersettings set courierfeatureenabled=1")
+        StartProgram(firstStart:=False)
+        Assert.Equal("SCANS.TXT", exportfilename)
+        Assert.Equal("yyyyMMdd", exportdatetimeformat)
+        Assert.Equal(1, intcourierfeatureenabled)
+    End Sub
+End Class
