@@ -33,6 +33,17 @@ Partial Class mainscreen
         Me.mnuregisterdevice = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuhelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuabout = New System.Windows.Forms.ToolStripMenuItem()
+        Me.lvscandata = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader()
+        Me.btnadd = New System.Windows.Forms.Button()
+        Me.btnedit = New System.Windows.Forms.Button()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -91,12 +102,91 @@ Partial Class mainscreen
         Me.mnuabout.Name = "mnuabout"
         Me.mnuabout.Text = "About"
         '
+        'lvscandata
+        '
+        Me.lvscandata.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lvscandata.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8})
+        Me.lvscandata.FullRowSelect = True
+        Me.lvscandata.HideSelection = False
+        Me.lvscandata.Location = New System.Drawing.Point(12, 36)
+        Me.lvscandata.MultiSelect = False
+        Me.lvscandata.Name = "lvscandata"
+        Me.lvscandata.Size = New System.Drawing.Size(760, 380)
+        Me.lvscandata.TabIndex = 1
+        Me.lvscandata.UseCompatibleStateImageBehavior = False
+        Me.lvscandata.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "Date / Time"
+        Me.ColumnHeader1.Width = 120
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Type"
+        Me.ColumnHeader2.Width = 40
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Matter"
+        Me.ColumnHeader3.Width = 110
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "Amount"
+        Me.ColumnHeader4.Width = 70
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "Courier"
+        Me.ColumnHeader5.Width = 90
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "Tracking Number"
+        Me.ColumnHeader6.Width = 120
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Text = "User ID"
+        Me.ColumnHeader7.Width = 70
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Text = "Details"
+        Me.ColumnHeader8.Width = 120
+        '
+        'btnadd
+        '
+        Me.btnadd.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnadd.Location = New System.Drawing.Point(12, 426)
+        Me.btnadd.Name = "btnadd"
+        Me.btnadd.Size = New System.Drawing.Size(75, 23)
+        Me.btnadd.TabIndex = 2
+        Me.btnadd.Text = "Add"
+        Me.btnadd.UseVisualStyleBackColor = True
+        '
+        'btnedit
+        '
+        Me.btnedit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnedit.Location = New System.Drawing.Point(93, 426)
+        Me.btnedit.Name = "btnedit"
+        Me.btnedit.Size = New System.Drawing.Size(75, 23)
+        Me.btnedit.TabIndex = 3
+        Me.btnedit.Text = "Edit"
+        Me.btnedit.UseVisualStyleBackColor = True
+        '
         'mainscreen
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.LightSteelBlue
         Me.ClientSize = New System.Drawing.Size(784, 461)
+        Me.Controls.Add(Me.btnedit)
+        Me.Controls.Add(Me.btnadd)
+        Me.Controls.Add(Me.lvscandata)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.MenuStrip1
@@ -119,4 +209,15 @@ Partial Class mainscreen
     Friend WithEvents mnuregisterdevice As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuhelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuabout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lvscandata As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnadd As System.Windows.Forms.Button
+    Friend WithEvents btnedit As System.Windows.Forms.Button
 End Class
