@@ -56,6 +56,8 @@ Public Class Couriers
         Me.btnupdate.Text = "Ok"
         Me.btncancel.Visible = True
         Me.btnupdate.Visible = True
+        ' An earlier insert leaves the name read-only; a new courier needs it typed.
+        txtselectedcourier.ReadOnly = False
         txtselectedcourier.Text = ""
         txtpretrackingurl.Text = ""
         txtposttrackingurl.Text = ""

@@ -1,5 +1,6 @@
 Imports System.Data.SQLite
 Imports System.IO
+Imports System.Collections.Generic
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -31,7 +32,33 @@ Public MustInherit Class ProgramTest
         End Using
     End Function
 
+    ''' <summary>Lets the program's events run, as a user's pause would, until the condition holds.</summary>
+    Protected Shared Sub WaitUntil(ByVal condition As Func(Of Boolean))
+        Dim deadline As Date = Now.AddSeconds(10)
+        Do Until condition() OrElse Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>Titles of the modal windows (message boxes, folder dialogs) that CloseDialogs closed.</summary>
+    Protected ReadOnly DialogsClosed As New List(Of String)
+    Private dialogTimer As Timer
+
+    ''' <summary>From now on, answers each modal window the program opens by closing it.</summary>
+    Protected Sub CloseDialogs()
+        dialogTimer = New Timer With {.Interval = 100}
+        AddHandler dialogTimer.Tick, Sub()
+                                         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                             DialogsClosed.Add(f.Text)
+                                             f.Close()
+                                         Next
+                                     End Sub
+        dialogTimer.Start()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        If dialogTimer IsNot Nothing Then dialogTimer.Dispose()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Close()
         Next

@@ -1,0 +1,28 @@
+Public Class EmailServerTests
+    Inherits ProgramTest
+
+    <Fact>
+    Public Sub EmailSettingsAreSavedByOkAndLoadedWhenTheWindowOpensAgain()
+        Dim main As mainscreen = StartProgram()
+        main.mnucourieremailserver.PerformClick()
+        Assert.Equal("25", fcourieremailserver.txtsmtpport.Text)
+        fcourieremailserver.txtsmtpemailaddress.Text = "scans@example.com"
+        fcourieremailserver.txtsmtpemailpassword.Text = "secret"
+        fcourieremailserver.txtsmtpemailserver.Text = "mail.example.com"
+        fcourieremailserver.txtsmtpport.Text = "587"
+        fcourieremailserver.chksmtpauthenticationrequired.Checked = True
+        fcourieremailserver.txtdefaultemailaddress.Text = "desk@example.com"
+        fcourieremailserver.btnok.PerformClick()
+        Assert.Equal("mail.example.com", StrSmtpEmailServer)
+        Assert.True(BolSmtpAuthentication)
+        Assert.Equal(587L, Scalar("select smtpport from courieremailserver"))
+
+        main.mnucourieremailserver.PerformClick()
+        Assert.Equal("scans@example.com", fcourieremailserver.txtsmtpemailaddress.Text)
+        Assert.Equal("secret", fcourieremailserver.txtsmtpemailpassword.Text)
+        Assert.Equal("mail.example.com", fcourieremailserver.txtsmtpemailserver.Text)
+        Assert.Equal("587", fcourieremailserver.txtsmtpport.Text)
+        Assert.True(fcourieremailserver.chksmtpauthenticationrequired.Checked)
+        Assert.Equal("desk@example.com", fcourieremailserver.txtdefaultemailaddress.Text)
+    End Sub
+End Class
