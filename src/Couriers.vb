@@ -78,8 +78,8 @@ Public Class Couriers
             sqlcmd.Parameters.AddWithValue("@name", txtselectedcourier.Text)
             ' Spaces in the URL parts are stored as %20, so a link joined from pre part, parcel
             ' number and post part carries no raw spaces.
-            sqlcmd.Parameters.AddWithValue("@pretrackingurl", txtpretrackingurl.Text.Replace(" ", "%20").Replace("'", "%'"))
-            sqlcmd.Parameters.AddWithValue("@posttrackingurl", txtposttrackingurl.Text.Replace(" ", "%20").Replace("'", "%'"))
+            sqlcmd.Parameters.AddWithValue("@pretrackingurl", txtpretrackingurl.Text.Replace(" ", "%20"))
+            sqlcmd.Parameters.AddWithValue("@posttrackingurl", txtposttrackingurl.Text.Replace(" ", "%20"))
             oConn.Open()
             sqlcmd.ExecuteNonQuery()
             oConn.Close()
@@ -92,8 +92,8 @@ Public Class Couriers
             Dim oConn As New SQLiteConnection(MasterConnectionString)
             Dim sqlcmd As New SQLiteCommand(strsql, oConn)
             sqlcmd.Parameters.AddWithValue("@name", txtselectedcourier.Text)
-            sqlcmd.Parameters.AddWithValue("@pretrackingurl", txtpretrackingurl.Text.Replace(" ", "%20").Replace("'", "%'"))
-            sqlcmd.Parameters.AddWithValue("@posttrackingurl", txtposttrackingurl.Text.Replace(" ", "%20").Replace("'", "%'"))
+            sqlcmd.Parameters.AddWithValue("@pretrackingurl", txtpretrackingurl.Text.Replace(" ", "%20"))
+            sqlcmd.Parameters.AddWithValue("@posttrackingurl", txtposttrackingurl.Text.Replace(" ", "%20"))
             ' Only reached with the "Update" caption, which this form shows only while exactly one
             ' row is selected. The Tag holds that row's id.
             sqlcmd.Parameters.AddWithValue("@id", Me.lvcouriers.SelectedItems.Item(0).Tag)
@@ -124,6 +124,8 @@ Public Class Couriers
         If Me.lvcouriers.SelectedItems.Count = 1 Then
             Me.btndelete.Enabled = True
             Me.btnupdate.Visible = True
+            ' An earlier insert leaves the name read-only; the selected courier can be renamed.
+            txtselectedcourier.ReadOnly = False
             Dim strsql As String
             strsql = "Select id,name,pretrackingurl,posttrackingurl from Couriers where id=@id"
             Dim oConn As New SQLiteConnection(MasterConnectionString)

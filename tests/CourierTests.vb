@@ -25,15 +25,17 @@ Public Class CourierTests
         fcouriers.lvcouriers.Items(1).Selected = True
         Assert.Equal("http://s/?n=", fcouriers.txtpretrackingurl.Text)
         Assert.Equal("Update", fcouriers.btnupdate.Text)
+        Assert.False(fcouriers.txtselectedcourier.ReadOnly)
+        fcouriers.txtselectedcourier.Text = "Speedy Express"
         fcouriers.txtposttrackingurl.Text = "&lang=en"
         fcouriers.btnupdate.PerformClick()
-        Assert.Equal("&lang=en", Scalar("select posttrackingurl from couriers where name=@p0", "Speedy"))
+        Assert.Equal("&lang=en", Scalar("select posttrackingurl from couriers where name=@p0", "Speedy Express"))
         Assert.Equal(2L, Scalar("select count(*) from couriers"))
 
         Assert.False(fcouriers.btndelete.Enabled)
         fcouriers.lvcouriers.Items(0).Selected = True
         fcouriers.btndelete.PerformClick()
-        Assert.Equal(New String() {"Speedy"}, Listed())
+        Assert.Equal(New String() {"Speedy Express"}, Listed())
         Assert.Equal(1L, Scalar("select count(*) from couriers"))
     End Sub
 
