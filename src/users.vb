@@ -100,7 +100,7 @@ Public Class users
                 objcon.Close()
                 LoadUsers()
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
 
@@ -109,7 +109,10 @@ Public Class users
 
     Private Sub btnadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnadd.Click
         ' Only one details form exists at a time, and Activate brings an already open one to the
-        ' front.
+        ' front. One open for Edit is closed first, so that Ok inserts a new user.
+        If Not fuserdetails Is Nothing AndAlso fuserdetails.IsEdit Then
+            fuserdetails.Close()
+        End If
         If fuserdetails Is Nothing Then
             fuserdetails = New userdetails
         End If
@@ -118,16 +121,21 @@ Public Class users
     End Sub
 
     Private Sub btnedit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnedit.Click
-        If fuserdetails Is Nothing Then
-            fuserdetails = New userdetails
-        End If
-        ' Set before Show, because Load reads the row only when IsEdit is True.
-        fuserdetails.IsEdit = True
+        ' Row is -1 when no row is selected, and then there is no user to edit.
         If tgusers.Row > -1 Then
+            ' Load reads the row only once, so a details form that is already open is closed first.
+            If Not fuserdetails Is Nothing Then
+                fuserdetails.Close()
+            End If
+            If fuserdetails Is Nothing Then
+                fuserdetails = New userdetails
+            End If
+            ' Set before Show, because Load reads the row only when IsEdit is True.
+            fuserdetails.IsEdit = True
             Dim intuserid As Integer = CInt(tgusers.Item(tgusers.Row, 0))
             fuserdetails.IntUserID = intuserid
+            fuserdetails.Show()
+            fuserdetails.Activate()
         End If
-        fuserdetails.Show()
-        fuserdetails.Activate()
     End Sub
 End Class
