@@ -852,10 +852,11 @@ Public Class Settings
 
     ''' <summary>
     ''' Picking a folder saves the whole settings row straight away, including the filename, the
-    ''' timestamp flag and the current localexportid, without waiting for Ok.
+    ''' timestamp flag and the current localexportid, without waiting for Ok. Cancelling the dialog
+    ''' changes nothing.
     ''' </summary>
     Private Sub btnexportpath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexportpath.Click
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim newdir As String = FolderBrowserDialog1.SelectedPath
         txtexportpath.Text = newdir
         exportpath = newdir

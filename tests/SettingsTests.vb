@@ -26,12 +26,21 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub TheFolderButtonSavesThePathAtOnce()
-        StartProgram().mnusettings.PerformClick()
-        MySettings.FolderBrowserDialog1.SelectedPath = IO.Path.GetTempPath()
+    Public Sub TheFolderButtonSavesThePathAtOnceAndCancelKeepsIt()
+        Dim main As mainscreen = StartProgram()
         CloseDialogs()
+        main.mnusettings.PerformClick()
+        MySettings.txtexportpath.Text = "/srv/exports"
+        MySettings.btnok.PerformClick()
+        main.mnusettings.PerformClick()
         MySettings.btnexportpath.PerformClick()
         Assert.NotEmpty(DialogsClosed)
+        Assert.Equal("/srv/exports", MySettings.txtexportpath.Text)
+        Assert.Equal("/srv/exports", Stored("exportpath"))
+
+        MySettings.FolderBrowserDialog1.SelectedPath = IO.Path.GetTempPath()
+        CloseDialogs(DialogResult.OK)
+        MySettings.btnexportpath.PerformClick()
         Assert.StartsWith("/tmp", MySettings.txtexportpath.Text)
         Assert.Equal(MySettings.txtexportpath.Text, Stored("exportpath"))
     End Sub

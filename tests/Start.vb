@@ -45,13 +45,14 @@ Public MustInherit Class ProgramTest
     Protected ReadOnly DialogsClosed As New List(Of String)
     Private dialogTimer As Timer
 
-    ''' <summary>From now on, answers each modal window the program opens by closing it.</summary>
-    Protected Sub CloseDialogs()
+    ''' <summary>From now on, answers each modal window the program opens by closing it with the answer given.</summary>
+    Protected Sub CloseDialogs(Optional ByVal answer As DialogResult = DialogResult.Cancel)
+        If dialogTimer IsNot Nothing Then dialogTimer.Dispose()
         dialogTimer = New Timer With {.Interval = 100}
         AddHandler dialogTimer.Tick, Sub()
                                          For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
                                              DialogsClosed.Add(f.Text)
-                                             f.Close()
+                                             f.DialogResult = answer
                                          Next
                                      End Sub
         dialogTimer.Start()
