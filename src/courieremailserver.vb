@@ -24,17 +24,17 @@ Public Class courieremailserver
         ' Only the first row is read; with no row the fields keep their designer defaults, such as
         ' port 25.
         If SQLReader.Read Then
-            txtsmtpemailaddress.Text = "" & SQLReader.GetString(0)
-            txtsmtpemailpassword.Text = "" & SQLReader.GetString(1)
-            txtsmtpemailserver.Text = "" & SQLReader.GetString(2)
+            txtsmtpemailaddress.Text = "" & SQLReader.GetValue(0)
+            txtsmtpemailpassword.Text = "" & SQLReader.GetValue(1)
+            txtsmtpemailserver.Text = "" & SQLReader.GetValue(2)
             ' Any nonzero value counts as authentication required.
             If SQLReader.GetInt32(3) = 0 Then
                 Me.chksmtpauthenticationrequired.Checked = False
             Else
                 Me.chksmtpauthenticationrequired.Checked = True
             End If
-            Me.txtsmtpport.Text = "" & SQLReader.GetInt32(4).ToString
-            Me.txtdefaultemailaddress.Text = "" & SQLReader.GetString(5)
+            Me.txtsmtpport.Text = "" & SQLReader.GetValue(4).ToString
+            Me.txtdefaultemailaddress.Text = "" & SQLReader.GetValue(5)
         End If
         SQLReader.Close()
         SqlConnection.Close()

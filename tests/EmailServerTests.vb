@@ -25,4 +25,15 @@ Public Class EmailServerTests
         Assert.True(fcourieremailserver.chksmtpauthenticationrequired.Checked)
         Assert.Equal("desk@example.com", fcourieremailserver.txtdefaultemailaddress.Text)
     End Sub
+
+    <Fact>
+    Public Sub NullSettingsShowAsBlankFields()
+        StartProgram().Close()
+        AllowNulls("courieremailserver")
+        Scalar("update courieremailserver set smtpemailpassword=null,smtpport=null,defaultemailaddress=null")
+        StartProgram(firstStart:=False).mnucourieremailserver.PerformClick()
+        Assert.Equal("", fcourieremailserver.txtsmtpemailpassword.Text)
+        Assert.Equal("", fcourieremailserver.txtsmtpport.Text)
+        Assert.Equal("", fcourieremailserver.txtdefaultemailaddress.Text)
+    End Sub
 End Class

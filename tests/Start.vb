@@ -32,6 +32,13 @@ Public MustInherit Class ProgramTest
         End Using
     End Function
 
+    ''' <summary>Rebuilds a table without its NOT NULL rules, as a database from elsewhere may hold it.</summary>
+    Protected Shared Sub AllowNulls(ByVal table As String)
+        Scalar("create table nullable as select * from " & table)
+        Scalar("drop table " & table)
+        Scalar("alter table nullable rename to " & table)
+    End Sub
+
     ''' <summary>Lets the program's events run, as a user's pause would, until the condition holds.</summary>
     Protected Shared Sub WaitUntil(ByVal condition As Func(Of Boolean))
         Dim deadline As Date = Now.AddSeconds(10)

@@ -17,4 +17,17 @@ Public Class StartTests
         Assert.Equal("yyyyMMdd", exportdatetimeformat)
         Assert.Equal(1, intcourierfeatureenabled)
     End Sub
+
+    <Fact>
+    Public Sub AFormatWhoseTextsAreNullLoadsThemAsEmptyAtStartAndInSettings()
+        StartProgram().Close()
+        AllowNulls("exportformats")
+        Scalar("update exportformats set postagetext=null,mattersuffix=null where id=0")
+        Dim main As mainscreen = StartProgram(firstStart:=False)
+        Assert.Equal("", exportpostagetext)
+        Assert.Equal("C", exportcouriertext)
+        main.mnusettings.PerformClick()
+        Assert.Equal("", MySettings.txttypepostage.Text)
+        Assert.Equal("", MySettings.txtmattersuffix.Text)
+    End Sub
 End Class
