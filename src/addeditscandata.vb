@@ -129,7 +129,7 @@ Public Class addeditscandata
                         ' number with each space turned into %20, then the trimmed
                         ' posttrackingurl. For example, parts "P" and "Q" with number "AB 12" give
                         ' "PAB%2012Q".
-                        StrTheURL = StrTheURL & Trim(dr.GetString(0)) & StrTrackingNo.Replace(" ", "%20").Replace("'", "''") & Trim(dr.GetString(1))
+                        StrTheURL = StrTheURL & Trim(dr.GetString(0)) & StrTrackingNo.Replace(" ", "%20") & Trim(dr.GetString(1))
                     End If
                     dr.Close()
                     Cmd.Dispose()
