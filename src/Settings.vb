@@ -429,6 +429,7 @@ Public Class Settings
         Do While r.Read
             ComboBox1.Items.Add(r.GetString(0))
         Loop
+        r.Close()
         com.Dispose()
         con.Dispose()
 

@@ -261,6 +261,7 @@ Public Class addeditscandata
         Do While dr.Read() = True
             cmbcourier.Items.Add(dr.GetString(0))
         Loop
+        dr.Close()
         Cmd.Dispose()
         Con.Dispose()
 
