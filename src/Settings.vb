@@ -261,11 +261,11 @@ Public Class Settings
 
     End Sub
 
-    Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancel.Click
+    Private Sub btncancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancel.Click
         Me.Close()
     End Sub
 
-    Private Sub GroupBox3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gbmatter.Enter
+    Private Sub gbmatter_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gbmatter.Enter
 
     End Sub
 

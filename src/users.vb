@@ -15,7 +15,7 @@ Public Class users
     Private ds As DataSet = New DataSet("users")
     Private intuserscount As Long
 
-    Private Sub btncancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
+    Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
         Me.Close()
     End Sub
 
