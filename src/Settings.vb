@@ -45,7 +45,7 @@ Public Class Settings
     End Sub
     Private Sub Settings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        LoadFormatesList()
+        LoadFormatsList()
         txtexportpath.Text = exportpath
         txtexportfilename.Text = exportfilename
         txtdexcolawyer.Text = exportdexcolawyer
@@ -418,7 +418,7 @@ Public Class Settings
     ''' Appends the stored descriptions after the designer's "New" item, sorted by description.
     ''' Repeated descriptions appear more than once.
     ''' </summary>
-    Private Sub LoadFormatesList()
+    Private Sub LoadFormatsList()
         Dim SqlStr As String = "select description from exportformats order by description"
         Dim con As SQLiteConnection = New SQLiteConnection(MasterConnectionString)
         Dim com As SQLiteCommand = New SQLiteCommand(SqlStr)
