@@ -15,7 +15,6 @@ Public Class addeditscandata
     Public strthetrackingnumber As String
     Public strthedetails As String
 
-    Dim StrUserID
     Private Sub addeditscandata_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Clearing the shared reference means it never points at a closed form.
         If faddeditscandata Is Nothing = False Then
@@ -54,11 +53,9 @@ Public Class addeditscandata
         End If
 
         'userid is set in both cases
-        StrUserID = GetUserID(IntID)
-
         ' GetUserID returns an empty string when no scandata row has id IntID, so a new entry
         ' starts with a blank user ID unless IntID names an existing row.
-        txtuserid.Text = StrUserID
+        txtuserid.Text = GetUserID(IntID)
 
 
     End Sub
@@ -200,7 +197,6 @@ Public Class addeditscandata
 
     Private Function AddToDatabase(ByVal StrTheType As String, ByVal StrTheAmount As String, ByVal StrTheMatter As String, ByVal dtTheDateTime As Date, ByVal StrTheCourierName As String, ByVal StrTheTrackingNumber As String, ByVal StrTheUserID As String, ByVal StrUniqueIdentifier As String) As Integer
         Dim StrTheDateTime As String = Format(dtTheDateTime, "yyyy-MM-dd HH:mm:ss")
-        Dim Amount As Decimal = Val(c1txtAmount.Text)
         Dim sql As String = "insert into scandata(type,amount,matter,scanneddt,couriername,couriertrackingnumber,userid,courieruniqueidentifier) values(" _
         & "@type,@amount,@matter,@scanneddt,@couriername,@couriertrackingnumber,@userid,@courieruniqueidentifier)"
         Dim Con As New SQLiteConnection(MasterConnectionString)

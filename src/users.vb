@@ -13,7 +13,6 @@ Public Class users
     ''' One dataset is reused across reloads, and the grid binds to its users table.
     ''' </summary>
     Private ds As DataSet = New DataSet("users")
-    Private intuserscount As Long
 
     Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
         Me.Close()
@@ -45,9 +44,6 @@ Public Class users
     Public Sub LoadUsers()
         ' Emptied first so Fill does not append another copy of the rows on each reload.
         ds.Clear()
-        Dim where As String = ""
-        Dim IsWhere As Boolean = False
-
         ' id must stay the first column, because delete and edit read column 0 of the selected row
         ' as the key.
         Dim strSql As String = "SELECT users.id,users.username FROM users order by username"
@@ -59,7 +55,6 @@ Public Class users
 
         da.Fill(ds, "users")
         tgusers.DataSource = ds.Tables("users")
-        intuserscount = ds.Tables("users").Rows.Count
 
         tgusers.ColumnHeaders = True
 
