@@ -33,7 +33,7 @@ Public Class courieremailserver
             Else
                 Me.chksmtpauthenticationrequired.Checked = True
             End If
-            Me.txtsmtpport.Text = "" & SQLReader.GetValue(4).ToString
+            Me.txtsmtpport.Text = "" & SQLReader.GetValue(4)
             Me.txtdefaultemailaddress.Text = "" & SQLReader.GetValue(5)
         End If
         SQLReader.Close()
